@@ -15,3 +15,27 @@ Partial Public Class Circuit14
     End Sub
 
 End Class
+
+Partial Public Class Circuit14
+
+    ''' <summary>Fills the cells of one table column, in its first count rows, with brush.</summary>
+    Public Sub paintColumn(sender As Object, e As TableLayoutCellPaintEventArgs, brush As Brush, column As Integer, count As Integer)
+        If e.Column = column AndAlso e.Row < count Then e.Graphics.FillRectangle(brush, e.CellBounds)
+    End Sub
+
+    ''' <summary>
+    ''' Sets the W, VA and VAR graph ranges around the circuit's present values: Main.fixScale divided
+    ''' by the zoom, never narrower than noise. The PF graph keeps -1 to 1.
+    ''' </summary>
+    Public Sub changeZoom(circuit As EnergyCircuit, zoom As Integer, noise As Decimal, ByRef text As String, MeterMin() As Decimal, MeterMax() As Decimal)
+        Dim values() As Decimal = {circuit.W, circuit.VA, circuit.VAR}
+        Dim span As Decimal = Math.Max(CDec(Main.fixScale) / zoom, noise)
+        For i As Integer = 0 To 2
+            MeterMin(i) = values(i) - span
+            MeterMax(i) = values(i) + span
+        Next
+        MeterMin(3) = -1
+        MeterMax(3) = 1
+        text = "± " & span.ToString("0.##")
+    End Sub
+End Class

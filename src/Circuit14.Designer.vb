@@ -45,5 +45,5 @@ Partial Class Circuit14
     Private MeterMax(3) As Decimal
     Private formLoad As Boolean = False
 
-    Private CircuitNumber As Integer = 13
+    Protected CircuitNumber As Integer = 13
 End Class

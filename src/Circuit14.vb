@@ -3,6 +3,12 @@ Partial Public Class Circuit14
     Inherits System.Windows.Forms.Form
 
     'Required by the Windows Form Designer
+    <System.Diagnostics.DebuggerStepThrough()>
+    Private Sub InitializeComponent()
+        Me.components = New System.ComponentModel.Container()
+        Me.tbZoom = New System.Windows.Forms.TrackBar()
+        Me.lbZoom = New System.Windows.Forms.Label()
+    End Sub
 
     Friend WithEvents zoomPanel As System.Windows.Forms.Panel
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox

@@ -100,7 +100,7 @@ Partial Public Class Main
         End Try
     End Sub
 
-    Private Sub CheckUpdateToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub CheckUpdateToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAbout.Click
         Me.CheckUpdate()
     End Sub
 #End Region
