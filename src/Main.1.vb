@@ -77,7 +77,9 @@ Partial Public Class Main
         Try
             TCPClient = New System.Net.Sockets.TcpClient()
             ConnectResult = TCPClient.BeginConnect(IPAddress.Text, CInt(ModbusPort.Text), Nothing, Nothing)
+            Dim deadline As DateTime = DateTime.Now.AddSeconds(5)
             While Not ConnectResult.AsyncWaitHandle.WaitOne(100)
+                If DateTime.Now > deadline Then Throw New TimeoutException(GetTranslation("The device did not answer"))
                 ConnectionProgress.Value = (ConnectionProgress.Value + 10) Mod 100
                 Application.DoEvents()
             End While
@@ -85,7 +87,8 @@ Partial Public Class Main
             ModbusStream = TCPClient.GetStream()
             ModbusStream.ReadTimeout = 4 * MS_PER_SEC
             InitMeters(modbusErr)
-            If modbusErr <> 0 Then Throw New IOException(GetTranslation("Unable to get PQube Version"))
+            ' Other read errors leave InitMeters' fallback device in place.
+            If modbusErr = ModbusError.ModbusInitError OrElse modbusErr = ModbusError.ModbusInitAbort Then Throw New IOException(GetTranslation("Unable to get PQube Version"))
         Catch ex As Exception
             ConnectionProgress.Visible = False
             LogForm.AppendToLog(GetTranslation("Connection failed") & ": " & ex.Message)
