@@ -38,13 +38,14 @@ Partial Public Class Main
         MasterMeterList = New MeterListRegister() {}
         ModbusNameRegisterTable = BuildRegisterTable()
         MeterIndexToRegister = New Integer(ModbusNameRegisterTable.Length) {}
-        CreateMeterGroups()
         RecordingStatus = New Label With {.Location = New Point(7, 465), .Size = New Size(270, 15), .ForeColor = Color.Red, .Visible = False}
         Controls.Add(RecordingStatus)
     End Sub
 
-    ' After the form has scaled itself: it opens compact, its right edge at the ExpandButton.
+    ' After the form has scaled itself: the meters go beside the ExpandButton, and the window opens
+    ' compact, its right edge at the ExpandButton.
     Private Sub Main_Load(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Load
+        CreateMeterGroups()
         FullWidth = ClientSize.Width
         ClientSize = New Size(ExpandButton.Right, ClientSize.Height)
     End Sub

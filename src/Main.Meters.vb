@@ -26,7 +26,7 @@ Partial Public Class Main
 
         For n As Integer = 0 To NumberOfMeters - 1
             MeterGroup(n) = New GroupBox With {.Text = GetTranslation("Meter") & " " & (n + 1), .Enabled = False,
-                .Location = New Point(If(n < 3, 405, 728), 42 + (n Mod 3) * 254), .Size = New Size(290, 250)}
+                .Location = New Point(If(n < 3, ExpandButton.Left - 295, ExpandButton.Right + 5), 42 + (n Mod 3) * 254), .Size = New Size(290, 250)}
             VoltageGroup(n) = New RadioButton With {.Text = GetTranslation("Voltage"), .Location = New Point(5, 16), .Size = New Size(66, 20)}
             CurrentGroup(n) = New RadioButton With {.Text = GetTranslation("Current"), .Location = New Point(72, 16), .Size = New Size(66, 20)}
             PowerGroup(n) = New RadioButton With {.Text = GetTranslation("Power"), .Location = New Point(139, 16), .Size = New Size(66, 20)}
