@@ -61,6 +61,11 @@ Public Module Harness
         End While
     End Sub
 
+    ''' <summary>Clicks a check box as the user does: it toggles, then raises Click.</summary>
+    Public Sub Press(box As CheckBox)
+        GetType(CheckBox).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(box, {EventArgs.Empty})
+    End Sub
+
     ''' <summary>The open message box's text, after which the box is closed.</summary>
     Public Function TakeMessageBox() As String
         Dim text As String = Nothing
