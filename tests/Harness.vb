@@ -114,9 +114,10 @@ Public Module Harness
         End Function
 
         ''' <summary>A copy of the sample file with some 16-bit registers changed.</summary>
-        Public Shared Function SampleWith(registers As String) As String
+        Public Shared Function SampleWith(registers As String, Optional oldText As String = "", Optional newText As String = "") As String
             Dim text As String = File.ReadAllText(Path.Combine(Root, "stubs", "pqube", "pqube3.json"))
-            For Each pair In registers.Split(","c)
+            If oldText <> "" Then text = text.Replace(oldText, newText)
+            For Each pair In registers.Split({","c}, StringSplitOptions.RemoveEmptyEntries)
                 Dim kv = pair.Split("="c)
                 text = System.Text.RegularExpressions.Regex.Replace(text, """" & kv(0) & """: -?\d+", """" & kv(0) & """: " & kv(1))
             Next
