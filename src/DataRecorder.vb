@@ -73,6 +73,11 @@ Public Class DataRecorder
         StartRecordButton.Enabled = ListOfMeters.Items.Count > 0
     End Sub
 
+    ' Start is offered only for a list to record and while no recording runs.
+    Private Sub DataRecorder_VisibleChanged(sender As Object, e As EventArgs) Handles Me.VisibleChanged
+        StartRecordButton.Enabled = ListOfMeters.Items.Count > 0 AndAlso Not StopRecordButton.Enabled
+    End Sub
+
     ' The recorder keeps its list and state, so closing only hides it.
     Private Sub DataRecorder_FormClosing(sender As Object, e As FormClosingEventArgs) Handles Me.FormClosing
         Main.isRecorderOpen = False

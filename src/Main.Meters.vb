@@ -50,6 +50,7 @@ Partial Public Class Main
             For Each rb As RadioButton In {VoltageGroup(n), CurrentGroup(n), PowerGroup(n), MiscGroup(n)}
                 AddHandler rb.CheckedChanged, AddressOf MeterGroup_CheckedChanged
             Next
+            AddHandler MeterGroup(n).EnabledChanged, AddressOf MeterGroup_EnabledChanged
             AddHandler MeterList(n).SelectedIndexChanged, AddressOf MeterList_SelectedIndexChanged
             AddHandler ColorPicker(n).SelectedIndexChanged, AddressOf ColorPicker_SelectedIndexChanged
         Next
@@ -65,6 +66,13 @@ Partial Public Class Main
         MeterList(n).Items.Add(GetTranslation("Disabled"))
         MeterList(n).Items.AddRange(MasterMeterList.Where(Function(m) m.MeterNumber = group).Select(Function(m) CObj(m.Name)).ToArray())
         MeterList(n).SelectedIndex = 0
+    End Sub
+
+    ' StopMeters empties the lists; a group enabled again refills its list for the group still checked.
+    Private Sub MeterGroup_EnabledChanged(ByVal sender As Object, ByVal e As EventArgs)
+        Dim group As GroupBox = DirectCast(sender, GroupBox)
+        Dim checkedGroup As RadioButton = group.Controls.OfType(Of RadioButton).FirstOrDefault(Function(r) r.Checked)
+        If group.Enabled AndAlso iPQubeType = PQubeTypes.PQube3 AndAlso checkedGroup IsNot Nothing Then MeterGroup_CheckedChanged(checkedGroup, e)
     End Sub
 
     Private Sub MeterList_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)
