@@ -80,7 +80,7 @@ Partial Public Class Main
 #Region "Check Update"
     Public Sub CheckUpdate()
         Try
-            Dim myHttpWebRequest As System.Net.HttpWebRequest = System.Net.HttpWebRequest.Create("https://downloads.example/tool-version.txt")
+            Dim myHttpWebRequest As System.Net.HttpWebRequest = System.Net.HttpWebRequest.Create(If(System.Configuration.ConfigurationManager.AppSettings("UpdateAddress"), "https://downloads.example/tool-version.txt"))
             ' 5000 ms. A timeout, like any other failure, lands in the empty Catch, so no box is
             ' shown.
             myHttpWebRequest.Timeout = 5000
