@@ -28,28 +28,23 @@ Public Class ConnectTests
 
     <Fact>
     Public Sub PickedMeterShowsValueScaleAndCharts()
-        Using dev As New Device()
-            Connect(dev)
-            Try
-                Ui(Sub()
-                       Dim m = TalvoDex.My.MyProject.Forms.Main
-                       Dim group = m.Controls.OfType(Of GroupBox).First(Function(g) g.Text = "Meter 2")
-                       group.Controls.OfType(Of RadioButton).First(Function(r) r.Text = "Current").Checked = True
-                       Dim list = group.Controls.OfType(Of ComboBox).First()
-                       Assert.Equal({"Disabled", "I1 Current", "I2 Current", "I3 Current", "I4 Current"}, list.Items.Cast(Of String))
-                       list.SelectedItem = "I2 Current"
-                       Assert.Equal({"0", "100"}, group.Controls.OfType(Of TextBox).Select(Function(t) t.Text))
-                   End Sub)
-                WaitFor(Function() TalvoDex.My.MyProject.Forms.Main.Controls.OfType(Of GroupBox).First(Function(g) g.Text = "Meter 2") _
-                            .Controls.OfType(Of Label).Any(Function(l) l.Text = "9.80 A"))
-                Ui(Sub()
-                       Dim group = TalvoDex.My.MyProject.Forms.Main.Controls.OfType(Of GroupBox).First(Function(g) g.Text = "Meter 2")
-                       Assert.All(group.Controls.OfType(Of PictureBox), Sub(p) Assert.NotNull(p.Image))
-                   End Sub)
-            Finally
-                Disconnect()
-            End Try
-        End Using
+        WithDevice(Nothing, Sub(dev)
+            Ui(Sub()
+                   Dim m = TalvoDex.My.MyProject.Forms.Main
+                   Dim group = m.Controls.OfType(Of GroupBox).First(Function(g) g.Text = "Meter 2")
+                   group.Controls.OfType(Of RadioButton).First(Function(r) r.Text = "Current").Checked = True
+                   Dim list = group.Controls.OfType(Of ComboBox).First()
+                   Assert.Equal({"Disabled", "I1 Current", "I2 Current", "I3 Current", "I4 Current"}, list.Items.Cast(Of String))
+                   list.SelectedItem = "I2 Current"
+                   Assert.Equal({"0", "100"}, group.Controls.OfType(Of TextBox).Select(Function(t) t.Text))
+               End Sub)
+            WaitFor(Function() TalvoDex.My.MyProject.Forms.Main.Controls.OfType(Of GroupBox).First(Function(g) g.Text = "Meter 2") _
+                        .Controls.OfType(Of Label).Any(Function(l) l.Text = "9.80 A"))
+            Ui(Sub()
+                   Dim group = TalvoDex.My.MyProject.Forms.Main.Controls.OfType(Of GroupBox).First(Function(g) g.Text = "Meter 2")
+                   Assert.All(group.Controls.OfType(Of PictureBox), Sub(p) Assert.NotNull(p.Image))
+               End Sub)
+        End Sub)
     End Sub
 
     <Fact>
@@ -91,19 +86,14 @@ Public Class ConnectTests
 
     <Fact>
     Public Sub ClassicDeviceGetsWholeListAndNoGroups()
-        Using dev As New Device(Device.SampleWith("1000=1,1001=4"))
-            Connect(dev)
-            Try
-                Ui(Sub()
-                       Dim m = TalvoDex.My.MyProject.Forms.Main
-                       Assert.Equal("Device type: PQube Classic", m.lbPQubeType.Text)
-                       Dim group = m.Controls.OfType(Of GroupBox).First(Function(g) g.Text = "Meter 1")
-                       Assert.Equal({"Disabled", "L1-N Voltage", "L2-N Voltage", "L3-N Voltage"}, group.Controls.OfType(Of ComboBox).First().Items.Cast(Of String))
-                       Assert.All(group.Controls.OfType(Of RadioButton), Sub(r) Assert.False(r.Enabled))
-                   End Sub)
-            Finally
-                Disconnect()
-            End Try
-        End Using
+        WithDevice(Device.SampleWith("1000=1,1001=4"), Sub(dev)
+            Ui(Sub()
+                   Dim m = TalvoDex.My.MyProject.Forms.Main
+                   Assert.Equal("Device type: PQube Classic", m.lbPQubeType.Text)
+                   Dim group = m.Controls.OfType(Of GroupBox).First(Function(g) g.Text = "Meter 1")
+                   Assert.Equal({"Disabled", "L1-N Voltage", "L2-N Voltage", "L3-N Voltage"}, group.Controls.OfType(Of ComboBox).First().Items.Cast(Of String))
+                   Assert.All(group.Controls.OfType(Of RadioButton), Sub(r) Assert.False(r.Enabled))
+               End Sub)
+        End Sub)
     End Sub
 End Class

@@ -46,12 +46,6 @@ Public Module Harness
         Ui(Sub() marshal.BeginInvoke(action))
     End Sub
 
-    Public ReadOnly Property Main As TalvoDex.Main
-        Get
-            Return Ui(Function() TalvoDex.My.MyProject.Forms.Main)
-        End Get
-    End Property
-
     ''' <summary>Waits until condition holds on the UI thread, or fails after 10 seconds.</summary>
     Public Sub WaitFor(condition As Func(Of Boolean))
         Dim until As DateTime = DateTime.Now.AddSeconds(10)
@@ -143,6 +137,18 @@ Public Module Harness
            End Sub)
         WaitFor(Function() TalvoDex.My.MyProject.Forms.Main.DisconnectButton.Enabled)
         Thread.Sleep(500)
+    End Sub
+
+    ''' <summary>Runs body connected to a stand-in serving file (the sample when Nothing), then disconnects.</summary>
+    Public Sub WithDevice(file As String, body As Action(Of Device))
+        Using dev As New Device(file)
+            Connect(dev)
+            Try
+                body(dev)
+            Finally
+                Disconnect()
+            End Try
+        End Using
     End Sub
 
     Public Sub Disconnect()

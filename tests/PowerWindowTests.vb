@@ -2,49 +2,39 @@ Public Class PowerWindowTests
 
     <Fact>
     Public Sub DualPowerShowsPrefixedPowersVoltagesAndCurrents()
-        Using dev As New Device()
-            Connect(dev)
-            Try
-                Ui(Sub() TalvoDex.My.MyProject.Forms.Main.btnDualPower.PerformClick())
-                Thread.Sleep(1500)
-                Ui(Sub()
-                       Dim window = TalvoDex.My.MyProject.Forms.DualPower
-                       Assert.Equal("12.50kW", window.PowerOut.Text)
-                       Assert.Equal("13.80kVA", window.VAIn.Text)
-                       Assert.Equal("960.00m", window.tPFOut.Text)
-                       Assert.Equal("94.70%", window.Efficiency.Text)
-                       Assert.Equal("230.10V", window.V1in.Text)
-                       Assert.Equal("4.20A", window.I1in.Text)
-                       Assert.Equal("1.30A", window.I3out.Text)
-                       window.Close()
-                       Assert.True(TalvoDex.My.MyProject.Forms.Main.btnDualPower.Enabled)
-                   End Sub)
-            Finally
-                Disconnect()
-            End Try
-        End Using
+        WithDevice(Nothing, Sub(dev)
+            Ui(Sub() TalvoDex.My.MyProject.Forms.Main.btnDualPower.PerformClick())
+            Thread.Sleep(1500)
+            Ui(Sub()
+                   Dim window = TalvoDex.My.MyProject.Forms.DualPower
+                   Assert.Equal("12.50kW", window.PowerOut.Text)
+                   Assert.Equal("13.80kVA", window.VAIn.Text)
+                   Assert.Equal("960.00m", window.tPFOut.Text)
+                   Assert.Equal("94.70%", window.Efficiency.Text)
+                   Assert.Equal("230.10V", window.V1in.Text)
+                   Assert.Equal("4.20A", window.I1in.Text)
+                   Assert.Equal("1.30A", window.I3out.Text)
+                   window.Close()
+                   Assert.True(TalvoDex.My.MyProject.Forms.Main.btnDualPower.Enabled)
+               End Sub)
+        End Sub)
     End Sub
 
     <Fact>
     Public Sub VfdShowsAveragesAmplitudesAndRipples()
-        Using dev As New Device()
-            Connect(dev)
-            Try
-                Ui(Sub() TalvoDex.My.MyProject.Forms.Main.btnVFD.PerformClick())
-                Thread.Sleep(1500)
-                Ui(Sub()
-                       Dim window = TalvoDex.My.MyProject.Forms.VFD
-                       Assert.Equal("310.5000V", window.Avg6.Text)
-                       Assert.Equal("324.5000V", window.Avg19.Text)
-                       Assert.Equal("14.5000V", window.Amp8.Text)
-                       Assert.Equal("4.20%", window.Rip6.Text)
-                       Assert.Equal("1.70%", window.Rip17.Text)
-                       window.Close()
-                       Assert.True(TalvoDex.My.MyProject.Forms.Main.btnVFD.Enabled)
-                   End Sub)
-            Finally
-                Disconnect()
-            End Try
-        End Using
+        WithDevice(Nothing, Sub(dev)
+            Ui(Sub() TalvoDex.My.MyProject.Forms.Main.btnVFD.PerformClick())
+            Thread.Sleep(1500)
+            Ui(Sub()
+                   Dim window = TalvoDex.My.MyProject.Forms.VFD
+                   Assert.Equal("310.5000V", window.Avg6.Text)
+                   Assert.Equal("324.5000V", window.Avg19.Text)
+                   Assert.Equal("14.5000V", window.Amp8.Text)
+                   Assert.Equal("4.20%", window.Rip6.Text)
+                   Assert.Equal("1.70%", window.Rip17.Text)
+                   window.Close()
+                   Assert.True(TalvoDex.My.MyProject.Forms.Main.btnVFD.Enabled)
+               End Sub)
+        End Sub)
     End Sub
 End Class

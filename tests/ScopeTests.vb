@@ -1,23 +1,18 @@
 Public Class ScopeTests
 
     Private Shared Sub OpenScope(file As String, check As Action(Of TalvoDex.Main))
-        Using dev As New Device(file)
-            Connect(dev)
-            Try
-                Ui(Sub() TalvoDex.My.MyProject.Forms.Main.btnScope.PerformClick())
-                Thread.Sleep(1500)
-                Ui(Sub()
-                       Dim m = TalvoDex.My.MyProject.Forms.Main
-                       Assert.True(TalvoDex.My.MyProject.Forms.Scope.Visible)
-                       Assert.False(m.btnScope.Enabled)
-                       check(m)
-                       TalvoDex.My.MyProject.Forms.Scope.Close()
-                       Assert.True(m.btnScope.Enabled)
-                   End Sub)
-            Finally
-                Disconnect()
-            End Try
-        End Using
+        WithDevice(file, Sub(dev)
+            Ui(Sub() TalvoDex.My.MyProject.Forms.Main.btnScope.PerformClick())
+            Thread.Sleep(1500)
+            Ui(Sub()
+                   Dim m = TalvoDex.My.MyProject.Forms.Main
+                   Assert.True(TalvoDex.My.MyProject.Forms.Scope.Visible)
+                   Assert.False(m.btnScope.Enabled)
+                   check(m)
+                   TalvoDex.My.MyProject.Forms.Scope.Close()
+                   Assert.True(m.btnScope.Enabled)
+               End Sub)
+        End Sub)
     End Sub
 
     <Fact>

@@ -9,6 +9,7 @@ Public Class UpdateTests
                                   Dim context = listener.GetContext()
                                   Dim body = System.Text.Encoding.ASCII.GetBytes(text)
                                   context.Response.ContentLength64 = body.Length
+                                  context.Response.KeepAlive = False
                                   context.Response.OutputStream.Write(body, 0, body.Length)
                                   context.Response.Close()
                                   listener.Stop()
