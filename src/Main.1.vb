@@ -22,7 +22,6 @@ Partial Public Class Main
         DataRecordFile = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments), "DataRecorder.csv")
 
         DataRecorderList = New ArrayList
-        Log_String = New ArrayList
         ModbusRegisterArray = New Byte(2 * 10000 - 1) {}
         ModbusResponseBuffer = New Byte(2 * 125 + 8) {}
         NumberOfRegistersPerBank = New Integer(3) {}
@@ -208,15 +207,15 @@ Partial Public Class Main
                 Dim body(header(4) * 256 + header(5) - 2) As Byte
                 ReadFully(body)
                 If (body(0) And &H80) <> 0 Then
-                    ErrorCode = If(body(1) = 2, ModbusError.ModbusOutOfRangeException, ModbusError.ModbusException)
+                    ErrorCode = If(body(1) = 2, ModbusError.ModbusOutOfRangeException, MODBUSEXCEPTION)
                     Return Nothing
                 End If
                 Return body
             Catch ex As IOException
-                ErrorCode = ModbusError.ModbusTimeout
+                ErrorCode = TIMEOUT
                 Return Nothing
             Catch ex As Exception
-                ErrorCode = ModbusError.ModbusReadError
+                ErrorCode = READERR
                 Return Nothing
             Finally
                 ModbusNetworkLockout = False
@@ -280,7 +279,6 @@ Partial Public Class Main
                 successfullyRequests += 1
             Else
                 poll.ReadErrCounter += 1
-                RegistersRead = k
                 Exit For
             End If
         Next

@@ -47,11 +47,8 @@ Public Enum PowerPrefix
     PREFIX_NONE = 8
 End Enum
 
+' Beside Main's TIMEOUT, READERR and MODBUSEXCEPTION codes (1 to 5).
 Public Enum ModbusError
-    ModbusNoError = 0
-    ModbusTimeout = 1
-    ModbusReadError = 3
-    ModbusException = 5
     ModbusOutOfRangeException = 6
     ModbusInitError = 7
     ModbusInitAbort = 8

@@ -53,13 +53,7 @@ Public Class ConnectTests
         Using dev As New Device()
             port = dev.Port
         End Using
-        UiLater(Sub()
-                    Dim m = TalvoDex.My.MyProject.Forms.Main
-                    m.Show()
-                    m.IPAddress.Text = "127.0.0.1"
-                    m.ModbusPort.Text = port.ToString()
-                    m.ConnectButton.PerformClick()
-                End Sub)
+        PressConnect(port)
         Assert.StartsWith("Unable to connect to 127.0.0.1:" & port, TakeMessageBox())
         Ui(Sub()
                Dim m = TalvoDex.My.MyProject.Forms.Main
@@ -72,13 +66,7 @@ Public Class ConnectTests
     <Fact>
     Public Sub DeviceWithoutVersionIsRefused()
         Using dev As New Device(Device.SampleWith("1000=0,1001=0"))
-            UiLater(Sub()
-                        Dim m = TalvoDex.My.MyProject.Forms.Main
-                        m.Show()
-                        m.IPAddress.Text = "127.0.0.1"
-                        m.ModbusPort.Text = dev.Port.ToString()
-                        m.ConnectButton.PerformClick()
-                    End Sub)
+            PressConnect(dev.Port)
             Assert.Contains("Unable to get PQube Version", TakeMessageBox())
             Ui(Sub() Assert.False(TalvoDex.My.MyProject.Forms.Main.btnScope.Enabled))
         End Using

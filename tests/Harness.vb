@@ -126,15 +126,20 @@ Public Module Harness
         End Sub
     End Class
 
+    ''' <summary>Types 127.0.0.1 and the port into Main's connection panel and presses Connect, without waiting.</summary>
+    Public Sub PressConnect(port As Integer)
+        UiLater(Sub()
+                    Dim m = TalvoDex.My.MyProject.Forms.Main
+                    m.Show()
+                    m.IPAddress.Text = "127.0.0.1"
+                    m.ModbusPort.Text = port.ToString()
+                    m.ConnectButton.PerformClick()
+                End Sub)
+    End Sub
+
     ''' <summary>Connects Main to the device and waits for the first poll.</summary>
     Public Sub Connect(device As Device)
-        Ui(Sub()
-               Dim m = TalvoDex.My.MyProject.Forms.Main
-               m.Show()
-               m.IPAddress.Text = "127.0.0.1"
-               m.ModbusPort.Text = device.Port.ToString()
-               m.ConnectButton.PerformClick()
-           End Sub)
+        PressConnect(device.Port)
         WaitFor(Function() TalvoDex.My.MyProject.Forms.Main.DisconnectButton.Enabled)
         Thread.Sleep(500)
     End Sub
