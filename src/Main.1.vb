@@ -156,8 +156,7 @@ Partial Public Class Main
     Private Sub RecordTimer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles RecordTimer.Tick
         Dim line As String = DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss")
         For Each name As String In DataRecorderList
-            Dim entry As ModbusNameRegister = ModbusNameRegisterTable(RecorderIndex(name))
-            Dim value As Single = If(entry.Float, ModbusGetFloat(ModbusRegisterArray, CInt(entry.Register)), ModbusGetShort(ModbusRegisterArray, CInt(entry.Register)))
+            Dim value As Single = MeterValue(ModbusNameRegisterTable(RecorderIndex(name)))
             line &= csv & value.ToString(System.Globalization.CultureInfo.InvariantCulture).Replace("."c, decpoint)
         Next
         DRWriter.WriteLine(line)

@@ -120,12 +120,7 @@ Partial Public Class Main
         Dim r As Integer = MeterIndexToRegister(MeterListIndex(n))
         If r = -1 OrElse Not MeterGroup(n).Enabled Then Exit Sub
         Dim entry As ModbusNameRegister = ModbusNameRegisterTable(r)
-        Dim value As Single
-        If entry.Float Then
-            value = ModbusGetFloat(ModbusRegisterArray, CInt(entry.Register))
-        Else
-            value = CShort(ModbusGetShort(ModbusRegisterArray, CInt(entry.Register)) - If(ModbusGetShort(ModbusRegisterArray, CInt(entry.Register)) > 32767, 65536, 0))
-        End If
+        Dim value As Single = MeterValue(entry)
         ChannelLabel(n).ForeColor = ChannelColor(n)
         ChannelLabel(n).Text = value.ToString("F" & entry.Rounding) & " " & entry.Units
 
@@ -162,6 +157,13 @@ Partial Public Class Main
         End Using
         StripChart(n).Image = chart
     End Sub
+
+    ''' <summary>An entry's present value in ModbusRegisterArray: a float, or a signed 16-bit register.</summary>
+    Private Function MeterValue(ByVal entry As ModbusNameRegister) As Single
+        If entry.Float Then Return ModbusGetFloat(ModbusRegisterArray, CInt(entry.Register))
+        Dim raw As Integer = ModbusGetShort(ModbusRegisterArray, CInt(entry.Register))
+        Return If(raw > 32767, raw - 65536, raw)
+    End Function
 
     ''' <summary>
     ''' The meters the lists show (groups 1 Voltage, 2 Current, 3 Power &amp; Energy, 4 Analog &amp;
