@@ -47,7 +47,6 @@ Partial Public Class Circuit14
         PowerTimer.Interval = CInt(CDbl(Main.ControlForm.TimerTickInterval.Text) * MS_PER_SEC)
         ShowCircuit()
         PowerTimer.Start()
-        formLoad = True
     End Sub
 
     Private Sub PowerTimer_Tick(sender As Object, e As EventArgs) Handles PowerTimer.Tick

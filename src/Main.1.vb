@@ -275,7 +275,6 @@ Partial Public Class Main
             Dim n As Integer = Math.Min(125, count - k)
             If ModbusRequest(READ_HOLDING_REGISTER, address + k, n, ModbusResponseBuffer, True, False, poll.TransactionID, modbusErr, 4) Then
                 Array.Copy(ModbusResponseBuffer, 0, ModbusRegisterArray, 2 * (register + k), 2 * n)
-                successfullyRequests += 1
             Else
                 poll.ReadErrCounter += 1
                 Exit For
