@@ -157,7 +157,7 @@ Partial Public Class Main
         Dim line As String = DateTime.Now.ToString("yyyy-MM-dd HH:mm:ss")
         For Each name As String In DataRecorderList
             Dim value As Single = MeterValue(ModbusNameRegisterTable(RecorderIndex(name)))
-            line &= csv & value.ToString(System.Globalization.CultureInfo.InvariantCulture).Replace("."c, decpoint)
+            line &= csv & changeDecimalPoint(value.ToString(System.Globalization.CultureInfo.InvariantCulture), decpoint)
         Next
         DRWriter.WriteLine(line)
     End Sub

@@ -68,11 +68,12 @@ Partial Public Class Main
         MeterList(n).SelectedIndex = 0
     End Sub
 
-    ' StopMeters empties the lists; a group enabled again refills its list for the group still checked.
+    ' StopMeters empties the lists; a group enabled again with an empty list refills it for the group still checked.
     Private Sub MeterGroup_EnabledChanged(ByVal sender As Object, ByVal e As EventArgs)
         Dim group As GroupBox = DirectCast(sender, GroupBox)
         Dim checkedGroup As RadioButton = group.Controls.OfType(Of RadioButton).FirstOrDefault(Function(r) r.Checked)
-        If group.Enabled AndAlso iPQubeType = PQubeTypes.PQube3 AndAlso checkedGroup IsNot Nothing Then MeterGroup_CheckedChanged(checkedGroup, e)
+        If group.Enabled AndAlso iPQubeType = PQubeTypes.PQube3 AndAlso checkedGroup IsNot Nothing AndAlso
+            MeterList(Array.IndexOf(MeterGroup, group)).Items.Count = 0 Then MeterGroup_CheckedChanged(checkedGroup, e)
     End Sub
 
     Private Sub MeterList_SelectedIndexChanged(ByVal sender As Object, ByVal e As EventArgs)

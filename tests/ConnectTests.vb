@@ -48,6 +48,25 @@ Public Class ConnectTests
     End Sub
 
     <Fact>
+    Public Sub ChosenMeterKeepsItsValueAcrossAModalBox()
+        WithDevice(Nothing, Sub(dev)
+            Dim group As GroupBox = Ui(Function() TalvoDex.My.MyProject.Forms.Main.Controls.OfType(Of GroupBox).First(Function(g) g.Text = "Meter 1"))
+            Ui(Sub()
+                   group.Controls.OfType(Of RadioButton).First(Function(r) r.Text = "Voltage").Checked = True
+                   group.Controls.OfType(Of ComboBox).First().SelectedItem = "L1-N Voltage"
+               End Sub)
+            WaitFor(Function() group.Controls.OfType(Of Label).Any(Function(l) l.Text = "230.10 V"))
+            UiLater(Sub() MessageBox.Show(TalvoDex.My.MyProject.Forms.Main, "modal"))
+            TakeMessageBox()
+            Thread.Sleep(1500)
+            Ui(Sub()
+                   Assert.Equal("L1-N Voltage", group.Controls.OfType(Of ComboBox).First().SelectedItem)
+                   Assert.Contains(group.Controls.OfType(Of Label), Function(l) l.Text = "230.10 V")
+               End Sub)
+        End Sub)
+    End Sub
+
+    <Fact>
     Public Sub RefusedConnectionGivesMessageAndEnablesNothing()
         Dim port As Integer
         Using dev As New Device()
