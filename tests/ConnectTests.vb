@@ -51,10 +51,7 @@ Public Class ConnectTests
     Public Sub ChosenMeterKeepsItsValueAcrossAModalBox()
         WithDevice(Nothing, Sub(dev)
             Dim group As GroupBox = Ui(Function() TalvoDex.My.MyProject.Forms.Main.Controls.OfType(Of GroupBox).First(Function(g) g.Text = "Meter 1"))
-            Ui(Sub()
-                   group.Controls.OfType(Of RadioButton).First(Function(r) r.Text = "Voltage").Checked = True
-                   group.Controls.OfType(Of ComboBox).First().SelectedItem = "L1-N Voltage"
-               End Sub)
+            Ui(Sub() PickMeter(TalvoDex.My.MyProject.Forms.Main, "Meter 1", "Voltage", "L1-N Voltage"))
             WaitFor(Function() group.Controls.OfType(Of Label).Any(Function(l) l.Text = "230.10 V"))
             UiLater(Sub() MessageBox.Show(TalvoDex.My.MyProject.Forms.Main, "modal"))
             TakeMessageBox()

@@ -126,6 +126,13 @@ Public Module Harness
         End Sub
     End Class
 
+    ''' <summary>Picks a meter in one of Main's six meter groups, as the user does.</summary>
+    Public Sub PickMeter(m As TalvoDex.Main, group As String, kind As String, meter As String)
+        Dim box = m.Controls.OfType(Of GroupBox).First(Function(g) g.Text = group)
+        box.Controls.OfType(Of RadioButton).First(Function(r) r.Text = kind).Checked = True
+        box.Controls.OfType(Of ComboBox).First().SelectedItem = meter
+    End Sub
+
     ''' <summary>Types 127.0.0.1 and the port into Main's connection panel and presses Connect, without waiting.</summary>
     Public Sub PressConnect(port As Integer)
         UiLater(Sub()

@@ -1,12 +1,5 @@
 Public Class RecorderTests
 
-    ''' <summary>Picks a meter in one of Main's six meter groups, as the user does.</summary>
-    Private Shared Sub PickMeter(m As TalvoDex.Main, group As String, kind As String, meter As String)
-        Dim box = m.Controls.OfType(Of GroupBox).First(Function(g) g.Text = group)
-        box.Controls.OfType(Of RadioButton).First(Function(r) r.Text = kind).Checked = True
-        box.Controls.OfType(Of ComboBox).First().SelectedItem = meter
-    End Sub
-
     <Fact>
     Public Sub RecordsHeaderAndOneLineATick()
         Dim file As String = Path.GetTempFileName()
