@@ -162,13 +162,13 @@ Partial Public Class Main
 
         'Add the check to figure out what type of PQube is being connected here
         iPQubeModel = 0
-        If iPQubeModel > UBound(modelTypeString) Then
-            iPQubeModel = 0
-        End If
         If PQubeMajorVersion >= 3 Then
             If PQubeMinorVersion >= 6 Then
                 If ModbusRequest(0, 1057, 1, RegisterBytes, True, False, ModbusTransactionIdentifier, modbusErr, 4) Then
                     iPQubeModel = ModbusGetShort(RegisterBytes, 0)
+                    If iPQubeModel > UBound(modelTypeString) Then
+                        iPQubeModel = 0
+                    End If
                     ' Models 0 and 3 map to NewIsPQube 1, model 1 to 2, and model 9 to 3; anything
                     ' else maps to 0. PopulateMeters treats 3 as the PQ Edge list.
                     If iPQubeModel = 0 OrElse iPQubeModel = 3 Then
@@ -182,7 +182,7 @@ Partial Public Class Main
                     End If
                 End If
                 If iPQubeModel <> 9 Then
-                    ' iPQubeModel indexes modelTypeString, so it must lie in 0 to 9.
+                    ' iPQubeModel indexes modelTypeString; a code above 9 was read as 0.
                     lbPQubeType.Text = GetTranslation("Device type") & ": PQube 3" & modelTypeString(iPQubeModel)
                 Else
                     lbPQubeVersion.Text = GetTranslation("Device Version") & ": " & PQubeMajorVersion.ToString & "." & PQubeMinorVersion.ToString & "." & PQubeRevision.ToString
@@ -512,7 +512,7 @@ Partial Public Class Main
         NumberOfRegistersPerBank(1) = 0
         NumberOfRegistersPerBank(2) = 0
         NumberOfRegistersPerBank(3) = 0
-        If (PQubeVersion = 3.3) Then
+        If (PQubeVersion = 3.3F) Then
             NumberOfRegistersPerBank(0) = 242
             NumberOfRegistersPerBank(1) = 860
             NumberOfRegistersPerBank(2) = 938
@@ -523,7 +523,7 @@ Partial Public Class Main
             Else
                 NumberOfRegistersPerBank(3) = 916
             End If
-        ElseIf (PQubeVersion = 3.4) Then
+        ElseIf (PQubeVersion = 3.4F) Then
             'eGo-green or eGo-silver
             NumberOfRegistersPerBank(0) = 242
             NumberOfRegistersPerBank(1) = 860

@@ -87,6 +87,7 @@ Partial Public Class Main
             Dim myHttpWebResponse As System.Net.HttpWebResponse = myHttpWebRequest.GetResponse()
             Dim myStreamReader As New StreamReader(myHttpWebResponse.GetResponseStream())
             Dim latestVer = myStreamReader.ReadToEnd()
+            myHttpWebResponse.Close()
             Dim currentVersion = Application.ProductVersion
             UpdateBox.isUptoDate = True
             ' Any difference in the text, including whitespace, counts as not up to date.

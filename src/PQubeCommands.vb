@@ -11,6 +11,7 @@ Public Class PQubeCommands
         snapshotProbeA.Enabled = isENVConnected(lbFirmwA.Text)
         snapshotProbeB.Enabled = isENVConnected(lbFirmwB.Text)
 
+        RemoveHandler SetHarmText.GotFocus, AddressOf Harmonic_GotFocus
         AddHandler SetHarmText.GotFocus, AddressOf Harmonic_GotFocus
     End Sub
 
@@ -77,11 +78,13 @@ Public Class PQubeCommands
     End Sub
 
     Private Sub SetHarmButton_Click(sender As Object, e As EventArgs) Handles SetHarmButton.Click
+        ' Empty or non-numeric text, or a value outside 0 to 65535, writes nothing.
+        Dim harmonic As UShort
+        If Not UShort.TryParse(SetHarmText.Text, harmonic) Then Return
         SetHarmButton.Enabled = False
 
         Dim cmdResp As Integer
-        ' Convert.ToUInt16 throws on empty or non-numeric text and on values outside 0 to 65535.
-        Main.ModbusWriteRegister(166, SetHarmButton.Enabled, Convert.ToUInt16(SetHarmText.Text), cmdResp)
+        Main.ModbusWriteRegister(166, SetHarmButton.Enabled, harmonic, cmdResp)
 
         Main.ReqHarmonic = True
     End Sub

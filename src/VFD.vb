@@ -31,7 +31,8 @@ Public Class VFD
         For i = 0 To UBound(meters)
             temp = meters(i)
             meter(i) = Main.Meter_Scaling(meters(i), exponent, temp, temp)
-            If unit = "%" AndAlso exponent <> 8 Then unit = "A"
+            ' A percentage keeps its value and takes no prefix.
+            If unit = "%" AndAlso exponent <> 8 Then meter(i) = meters(i) : exponent = 8
             displayMeters(i).Text = Format(meter(i), formatString) & multiplier(exponent) & unit
         Next
     End Sub

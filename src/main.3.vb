@@ -73,6 +73,7 @@ Partial Public Class Main
                     .gbSendEmail.Location = New Point(.gbProbeB.Location.X, .gbProbeB.Location.Y + .gbProbeB.Height + FIVE_PIXELS)
                     .ResetPeakGroup.Location = New Point(.gbSendEmail.Location.X, .gbSendEmail.Location.Y + .gbSendEmail.Height + FIVE_PIXELS)
                     .ResetEnergyGroup.Location = New Point(.ResetPeakGroup.Location.X, .ResetPeakGroup.Location.Y + .ResetPeakGroup.Height + FIVE_PIXELS)
+                    .ResetAnEnergyGroup.Location = New Point(.ResetEnergyGroup.Location.X, .ResetEnergyGroup.Location.Y + .ResetEnergyGroup.Height + FIVE_PIXELS)
                     .btnClose.Location = New Point(110, .ResetAnEnergyGroup.Location.Y + .ResetAnEnergyGroup.Height + 6)
 
                 Else
@@ -331,7 +332,7 @@ Partial Public Class Main
         Dim tempReg As Integer = ModbusNameRegisterTable(tempIndex).Register
         Dim tempCount As Integer = UBound(myParam.Counts)
         Dim mVal As Decimal
-        Dim mFreq As Integer
+        Dim mFreq As Decimal
         Dim phaseName As String() = {"L1-E", "L2-E", "L3-E", "N-E"}
         Dim mind As Integer
 
@@ -372,7 +373,7 @@ Partial Public Class Main
         Return str
     End Function
 
-    Private Sub Calculate_2_9(ByVal myParam As HFEmissions, ByRef freq As Integer, ByRef mag As Decimal, ByRef phase As Integer)
+    Private Sub Calculate_2_9(ByVal myParam As HFEmissions, ByRef freq As Decimal, ByRef mag As Decimal, ByRef phase As Integer)
 
         Dim max As Decimal = 0
         Dim mind As Integer
@@ -387,9 +388,9 @@ Partial Public Class Main
         Next
 
         ' Counts hold 3 phases of 36 bins each. Example: mind 40 gives phase 1 (L2-E) and bin 4,
-        ' so 2 + 4 * 0.2 = 2.8, which CInt rounds to a whole 3 kHz.
+        ' so 2 + 4 * 0.2 = 2.8 kHz.
         phase = CInt(Math.Floor(mind / 36))
-        freq = CInt(2 + ((mind Mod 36) * 0.2))
+        freq = 2 + ((mind Mod 36) * CDec(0.2))
         mag = max
 
     End Sub
@@ -432,9 +433,8 @@ Partial Public Class Main
 
     Private Sub btnHF8_150k_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHF8_150k.Click
 
-        ' Allowed for firmware 3.9 revision 7 or later, or for major 3 or above with minor above
-        ' 9.
-        If (PQubeMajorVersion = 3 And PQubeMinorVersion = 9 And PQubeRevision >= 7) Or (PQubeMajorVersion >= 3 And PQubeMinorVersion > 9) Then
+        ' Allowed for firmware 3.9 revision 7 or later, 3.10 or later, or any major above 3.
+        If (PQubeMajorVersion = 3 And PQubeMinorVersion = 9 And PQubeRevision >= 7) Or (PQubeMajorVersion >= 3 And PQubeMinorVersion > 9) Or PQubeMajorVersion > 3 Then
             btnHF8_150k.Enabled = False
             With HF_8_150kHz
 

@@ -9,8 +9,8 @@ Public Class ChartWindowTests
             Ui(Sub()
                    Dim m = TalvoDex.My.MyProject.Forms.Main
                    Dim window = TalvoDex.My.MyProject.Forms.HF_2_9kHz
-                   Assert.Equal("0.80V @ 3.00kHz (L2-E)", m.hf2_9k.maxVals)
-                   Assert.Equal("Max: 0.80V @ 3.00kHz (L2-E)", window.lbMax.Text)
+                   Assert.Equal("0.80V @ 2.80kHz (L2-E)", m.hf2_9k.maxVals)
+                   Assert.Equal("Max: 0.80V @ 2.80kHz (L2-E)", window.lbMax.Text)
                    Assert.Equal({"L1-E ", "L2-E ", "L3-E "}, window.Chart1.Series.Select(Function(s) s.Name))
                    Assert.All(window.Chart1.Series, Sub(s) Assert.Equal(36, s.Points.Count))
                    window.Close()
@@ -25,6 +25,12 @@ Public Class ChartWindowTests
             UiLater(Sub() TalvoDex.My.MyProject.Forms.Main.btnHF8_150k.PerformClick())
             Assert.Equal("PQube3 firmware update required.", TakeMessageBox())
             Ui(Sub() Assert.False(Application.OpenForms.OfType(Of TalvoDex.HF_8_150kHz).Any()))
+        End Sub)
+        ' A newer major version opens the window at any minor.
+        WithDevice(Device.SampleWith("1000=4,1001=0"), Sub(dev)
+            UiLater(Sub() TalvoDex.My.MyProject.Forms.Main.btnHF8_150k.PerformClick())
+            WaitFor(Function() Application.OpenForms.OfType(Of TalvoDex.HF_8_150kHz).Any())
+            Ui(Sub() TalvoDex.My.MyProject.Forms.HF_8_150kHz.Close())
         End Sub)
     End Sub
 

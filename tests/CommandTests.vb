@@ -16,6 +16,9 @@ Public Class CommandTests
                    Dim window = TalvoDex.My.MyProject.Forms.PQubeCommands
                    Assert.Equal("Firmware Version: 1.2", window.lbFirmwA.Text)
                    Assert.Equal("Model: ENV2-THP-B01", window.lbModelB.Text)
+                   ' With probe B shown, the annual energy reset sits under the energy reset, and Close under it.
+                   Assert.Equal(window.ResetEnergyGroup.Bottom + 5, window.ResetAnEnergyGroup.Top)
+                   Assert.Equal(window.ResetAnEnergyGroup.Bottom + 6, window.btnClose.Top)
                    window.SnapshotButton.PerformClick()
                    Assert.Equal(Color.Green.ToArgb(), ShownColor(window.pSnap).ToArgb())
                    Assert.True(window.SnapshotButton.Enabled)
@@ -47,6 +50,9 @@ Public Class CommandTests
             Ui(Sub()
                    Dim window = TalvoDex.My.MyProject.Forms.PQubeCommands
                    Assert.True(window.HarmonicGroup.Visible)
+                   window.SetHarmText.Text = "seven"
+                   window.SetHarmButton.PerformClick()
+                   Assert.True(window.SetHarmButton.Enabled)
                    window.SetHarmText.Text = "7"
                    window.SetHarmButton.PerformClick()
                    window.btnClose.PerformClick()

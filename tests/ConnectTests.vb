@@ -64,6 +64,13 @@ Public Class ConnectTests
     End Sub
 
     <Fact>
+    Public Sub ModelCodeBeyondTheNamesIsShownAsPlainPQube3()
+        WithDevice(Device.SampleWith("1057=12"), Sub(dev)
+            Ui(Sub() Assert.Equal("Device type: PQube 3", TalvoDex.My.MyProject.Forms.Main.lbPQubeType.Text))
+        End Sub)
+    End Sub
+
+    <Fact>
     Public Sub RefusedConnectionGivesMessageAndEnablesNothing()
         Dim port As Integer
         Using dev As New Device()

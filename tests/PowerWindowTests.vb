@@ -22,7 +22,8 @@ Public Class PowerWindowTests
 
     <Fact>
     Public Sub VfdShowsAveragesAmplitudesAndRipples()
-        WithDevice(Nothing, Sub(dev)
+        ' A ripple below 1 % stays in percent, and so does the next channel.
+        WithDevice(Device.SampleWith("", "3.1, 2.7, 4.2, 5.3", "3.1, 2.7, 0.5, 5.3"), Sub(dev)
             Ui(Sub() TalvoDex.My.MyProject.Forms.Main.btnVFD.PerformClick())
             Thread.Sleep(1500)
             Ui(Sub()
@@ -30,7 +31,8 @@ Public Class PowerWindowTests
                    Assert.Equal("310.5000V", window.Avg6.Text)
                    Assert.Equal("324.5000V", window.Avg19.Text)
                    Assert.Equal("14.5000V", window.Amp8.Text)
-                   Assert.Equal("4.20%", window.Rip6.Text)
+                   Assert.Equal("0.50%", window.Rip6.Text)
+                   Assert.Equal("5.30%", window.Rip7.Text)
                    Assert.Equal("1.70%", window.Rip17.Text)
                    window.Close()
                    Assert.True(TalvoDex.My.MyProject.Forms.Main.btnVFD.Enabled)
