@@ -49,7 +49,7 @@ Partial Public Class Main
 
         ' 25 registers from 1000. Shorts 0 to 3 are the version; two-register floats start at 4,
         ' 6, 8, 12 and 20; shorts sit at 22 and 24. Offset 24 is the last register read.
-        If ModbusRequest(0, 1000, 25, RegisterBytes, True, False, ModbusTransactionIdentifier, modbusErr, 4) Then
+        If ModbusRequest(READ_HOLDING_REGISTER, 1000, 25, RegisterBytes, True, False, ModbusTransactionIdentifier, modbusErr, 4) Then
 
             ' Firmware 1.3 with a build below 2022 sets NominalBug, which keeps the harmonic
             ' commands disabled below.
@@ -88,15 +88,15 @@ Partial Public Class Main
             ElseIf PQubeVersion >= 3.0 Then
                 'used for choosing firmware
                 If PQubeMinorVersion >= 3 Then
-                    iPQubeType = 1
+                    iPQubeType = PQubeTypes.PQube3
                     NewIsPQube = 1
                 Else
-                    iPQubeType = 0
+                    iPQubeType = PQubeTypes.PQube1
                 End If
                 lbPQubeType.Text = GetTranslation("Device type") & ": " & GetTranslation("PQube 3")
             Else
                 'used for choosing firmware
-                iPQubeType = 0
+                iPQubeType = PQubeTypes.PQube1
                 lbPQubeType.Text = GetTranslation("Device type") & ": " & GetTranslation("PQube Classic")
             End If
 
@@ -125,7 +125,7 @@ Partial Public Class Main
                 PQubeRevision = 0
                 PQubeBuildNumber = 0
                 PQubeVersion = 1.3F
-                iPQubeType = 0
+                iPQubeType = PQubeTypes.PQube1
                 lbPQubeVersion.Text = GetTranslation("Device Version") & ": -.-.-"
                 NominalLN = 0.0F
                 NominalLL = 0.0F
@@ -155,33 +155,33 @@ Partial Public Class Main
         ' show V.
         If PQubeVersion >= 3.0 Then
             'Get the device's Voltage/Current base Units
-            If ModbusRequest(0, 1028, 1, RegisterBytes, True, False, ModbusTransactionIdentifier, modbusErr, 4) Then
+            If ModbusRequest(READ_HOLDING_REGISTER, 1028, 1, RegisterBytes, True, False, ModbusTransactionIdentifier, modbusErr, 4) Then
                 VHUnits = ModbusGetShort(RegisterBytes, 0)
             End If
         End If
 
         'Add the check to figure out what type of PQube is being connected here
-        iPQubeModel = 0
+        iPQubeModel = PQUBE3_BASE
         If PQubeMajorVersion >= 3 Then
             If PQubeMinorVersion >= 6 Then
-                If ModbusRequest(0, 1057, 1, RegisterBytes, True, False, ModbusTransactionIdentifier, modbusErr, 4) Then
+                If ModbusRequest(READ_HOLDING_REGISTER, 1057, 1, RegisterBytes, True, False, ModbusTransactionIdentifier, modbusErr, 4) Then
                     iPQubeModel = ModbusGetShort(RegisterBytes, 0)
                     If iPQubeModel > UBound(modelTypeString) Then
-                        iPQubeModel = 0
+                        iPQubeModel = PQUBE3_BASE
                     End If
                     ' Models 0 and 3 map to NewIsPQube 1, model 1 to 2, and model 9 to 3; anything
                     ' else maps to 0. PopulateMeters treats 3 as the PQ Edge list.
-                    If iPQubeModel = 0 OrElse iPQubeModel = 3 Then
+                    If iPQubeModel = PQUBE3_BASE OrElse iPQubeModel = PQUBE3_420OUT Then
                         NewIsPQube = 1
-                    ElseIf iPQubeModel = 1 Then
+                    ElseIf iPQubeModel = PQUBE3_E Then
                         NewIsPQube = 2
-                    ElseIf iPQubeModel = 9 Then
+                    ElseIf iPQubeModel = PQUBE_EDGE Then
                         NewIsPQube = 3
                     Else
                         NewIsPQube = 0
                     End If
                 End If
-                If iPQubeModel <> 9 Then
+                If iPQubeModel <> PQUBE_EDGE Then
                     ' iPQubeModel indexes modelTypeString; a code above 9 was read as 0.
                     lbPQubeType.Text = GetTranslation("Device type") & ": PQube 3" & modelTypeString(iPQubeModel)
                 Else
@@ -194,11 +194,11 @@ Partial Public Class Main
                 If PQubeMajorVersion >= 3 Then
                     If (PQubeMinorVersion >= 8) Then
                         'check for a VFD-mode PQube
-                        If ModbusRequest(0, 1058, 1, RegisterBytes, True, False, ModbusTransactionIdentifier, modbusErr, 4) Then
+                        If ModbusRequest(READ_HOLDING_REGISTER, 1058, 1, RegisterBytes, True, False, ModbusTransactionIdentifier, modbusErr, 4) Then
                             VFDMode = ModbusGetShort(RegisterBytes, 0)
                         End If
                         'get the IEEE 519-17 harmonic units
-                        If ModbusRequest(0, 1059, 1, RegisterBytes, True, False, ModbusTransactionIdentifier, modbusErr, 4) Then
+                        If ModbusRequest(READ_HOLDING_REGISTER, 1059, 1, RegisterBytes, True, False, ModbusTransactionIdentifier, modbusErr, 4) Then
                             curHUnit = ModbusGetShort(RegisterBytes, 0)
                         End If
                     End If
@@ -206,7 +206,7 @@ Partial Public Class Main
                 If PQubeMajorVersion >= 3 Then
                     If (PQubeMinorVersion >= 9) Then
                         'get temp unit type
-                        If ModbusRequest(0, 1060, 1, RegisterBytes, True, False, ModbusTransactionIdentifier, modbusErr, 4) Then
+                        If ModbusRequest(READ_HOLDING_REGISTER, 1060, 1, RegisterBytes, True, False, ModbusTransactionIdentifier, modbusErr, 4) Then
                             tempUnit = ModbusGetShort(RegisterBytes, 0)
                         End If
                     End If
@@ -270,7 +270,7 @@ Partial Public Class Main
                 Dim powerReductionStartRegister = Array.FindIndex(ModbusNameRegisterTable, Function(f As ModbusNameRegister) f.Register = 3540)
                 Dim powerReductionEndRegister = Array.FindIndex(ModbusNameRegisterTable, Function(f As ModbusNameRegister) f.Register = 3548)
                 'PQube3e
-                If iPQubeModel = 1 Then
+                If iPQubeModel = PQUBE3_E Then
                     NumberOfRegistersPerBank(2) = 1292
                     For i = powerReductionStartRegister To powerReductionEndRegister
                         ModbusNameRegisterTable(i).ShowMeter = True
@@ -315,11 +315,11 @@ Partial Public Class Main
         ValueListOrg = PopulateMeters(VHUnits, curHUnit, NewIsPQube)
 
         Dim n As Integer
-        For n = 0 To 5
+        For n = 0 To NumberOfMeters - 1
 
             ' Only type 0 devices get the list refilled here; for type 1 the existing items are
             ' kept.
-            If iPQubeType = 0 Then
+            If iPQubeType = PQubeTypes.PQube1 Then
                 MeterList(n).Items.Clear()
                 MeterList(n).Items.AddRange(ValueListOrg)
                 ' Index 0 is the "Disabled" entry that PopulateMeters puts first.
@@ -336,7 +336,7 @@ Partial Public Class Main
             MeterListIndex(n) = 0
             ColorPicker(n).SelectedIndex = 0
 
-            If iPQubeType = 0 Then 'Old Style PQube
+            If iPQubeType = PQubeTypes.PQube1 Then 'Old Style PQube
                 VoltageGroup(n).Enabled = False
                 CurrentGroup(n).Enabled = False
                 PowerGroup(n).Enabled = False
@@ -344,7 +344,7 @@ Partial Public Class Main
             Else
                 VoltageGroup(n).Enabled = True
                 ' Models 2 and 4 ("v" and "vr") get no current or power groups.
-                If iPQubeModel = 2 OrElse iPQubeModel = 4 Then
+                If iPQubeModel = PQUBE3_V OrElse iPQubeModel = PQUBE3_VR Then
                     CurrentGroup(n).Enabled = False
                     PowerGroup(n).Enabled = False
                 Else
@@ -379,10 +379,10 @@ Partial Public Class Main
         'Enable the Circuit Button if its already a user choice to be visible
         If PQubeMajorVersion >= 3 Then
             If PQubeMinorVersion >= 5 Then
-                If (iPQubeModel = 0 OrElse iPQubeModel = 1) Then
+                If (iPQubeModel = PQUBE3_BASE OrElse iPQubeModel = PQUBE3_E) Then
                     ' Model 0 gets 8 circuit buttons, model 1 gets 14.
                     Dim NumberOfCircuitButtons = 8
-                    If iPQubeModel = 1 Then
+                    If iPQubeModel = PQUBE3_E Then
                         NumberOfCircuitButtons = 14
                     End If
                     For i = 0 To NumberOfCircuitButtons - 1
@@ -391,7 +391,7 @@ Partial Public Class Main
 
                     ' 28 registers: the first 14 fill CircuitPhaseConfig and the next 14 fill
                     ' CircuitVoltagePhase, so each array may hold at most 14 entries.
-                    If ModbusRequest(0, 1029, 28, RegisterBytes, True, False, ModbusTransactionIdentifier, modbusErr, 4) Then
+                    If ModbusRequest(READ_HOLDING_REGISTER, 1029, 28, RegisterBytes, True, False, ModbusTransactionIdentifier, modbusErr, 4) Then
                         'Fill the arrays with the modbus response
                         For i = 0 To UBound(CircuitPhaseConfig)
                             CircuitPhaseConfig(i) = ModbusGetShort(RegisterBytes, i)
@@ -424,7 +424,7 @@ Partial Public Class Main
         End If
 
         'Enable the Dual Power Button if this is a PQube 3e
-        If iPQubeModel = 1 Then
+        If iPQubeModel = PQUBE3_E Then
             btnDualPower.Enabled = True
         Else
             btnDualPower.Enabled = False
@@ -438,8 +438,8 @@ Partial Public Class Main
         selectNominals(myPowerConfig)
 
         'Create a new class to hold the data for high frequency PQube's
-        initializeHF(hf2_9k, 108, 3)
-        initializeHF(hf8_150k, 288, 4)
+        initializeHF(hf2_9k, 108, PHASES_3)
+        initializeHF(hf8_150k, 288, PHASES_4)
 
         'create a harmonics object for every scope on the harmonics form
         initializeHarmonics(voltHarm, 150)
@@ -698,7 +698,7 @@ Partial Public Class Main
     Private Sub StopMeters()
         Dim i As Integer
 
-        For i = 0 To 5
+        For i = 0 To NumberOfMeters - 1
             MeterGroup(i).Enabled = False
             BlankOutStripChart(i)
             MeterList(i).Items.Clear()

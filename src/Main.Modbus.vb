@@ -62,7 +62,7 @@ Partial Public Class Main
         Dim steps As Integer = 0
         If value <> 0 Then steps = CInt(Math.Floor(Math.Log10(Math.Abs(CDbl(value))) / 3))
         steps = Math.Max(-8, Math.Min(8, steps))
-        exponent = steps + 8
+        exponent = steps + PowerPrefix.PREFIX_NONE
         Dim factor As Decimal = CDec(Math.Pow(1000, steps))
         lowLimit = lowLimit / factor
         highLimit = highLimit / factor

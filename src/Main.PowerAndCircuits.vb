@@ -34,7 +34,7 @@ Partial Public Class Main
         btnDualPower.Enabled = False
         ' The text is in seconds and the timer takes milliseconds, so "0.5" becomes 500. Text that
         ' does not parse as a number throws here, before the window opens.
-        DualPower.DualPowerTimer.Interval = CInt(Convert.ToDouble(ControlForm.TimerTickInterval.Text) * 1000)
+        DualPower.DualPowerTimer.Interval = CInt(Convert.ToDouble(ControlForm.TimerTickInterval.Text) * MS_PER_SEC)
         LoadDualPower(Dual_Power)
         DualPower.Show()
     End Sub
@@ -71,7 +71,7 @@ Partial Public Class Main
 
     Private Sub VFD_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnVFD.Click
         btnVFD.Enabled = False
-        VFD.VFDTimer.Interval = CInt(Convert.ToDouble(ControlForm.TimerTickInterval.Text) * 1000)
+        VFD.VFDTimer.Interval = CInt(Convert.ToDouble(ControlForm.TimerTickInterval.Text) * MS_PER_SEC)
         LoadVFD(myVFDMeters)
         VFD.Show()
     End Sub

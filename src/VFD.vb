@@ -32,7 +32,7 @@ Public Class VFD
             temp = meters(i)
             meter(i) = Main.Meter_Scaling(meters(i), exponent, temp, temp)
             ' A percentage keeps its value and takes no prefix.
-            If unit = "%" AndAlso exponent <> 8 Then meter(i) = meters(i) : exponent = 8
+            If unit = "%" AndAlso exponent <> PowerPrefix.PREFIX_NONE Then meter(i) = meters(i) : exponent = PowerPrefix.PREFIX_NONE
             displayMeters(i).Text = Format(meter(i), formatString) & multiplier(exponent) & unit
         Next
     End Sub
