@@ -68,9 +68,7 @@ Partial Public Class Circuit14
         Me.pPF = New PictureBox With {.Location = New Point(10, 387), .Size = New Size(320, 85), .BackColor = Color.White}
         Me.gbPower = Group("Power", New Point(350, 32), New Size(340, 486), Me.tbW, Me.pW, Me.tbVA, Me.pVA, Me.tbVAR, Me.pVAR, Me.tbPF, Me.pPF)
 
-        ' The track bar gets its range before it is joined to its handler.
-        Dim zoom As New TrackBar With {.Location = New Point(350, 522), .Size = New Size(200, 45), .Minimum = 1, .Maximum = 10, .Value = 1}
-        Me.tbZoom = zoom
+        Me.tbZoom = New TrackBar With {.Location = New Point(350, 522), .Size = New Size(200, 45), .Minimum = 1, .Maximum = 10, .Value = 1}
         Me.lbZoom = New Label With {.Location = New Point(560, 530), .Size = New Size(130, 20)}
 
         Me.ClientSize = New Size(702, 570)

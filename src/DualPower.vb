@@ -19,18 +19,15 @@ Public Class DualPower
     End Sub
 
     Private Sub updateDualPower()
-        Dim prefix(16) As String
         ' numExponent indexes this table, where 8 is the empty prefix, so it must stay within 0 to
         ' 16.
-        prefix = New String() {"y", "z", "a", "f", "p", "n", "μ", "m", "", "k", "M", "G", "T", "P", "E", "Z", "Y"}
+        Dim prefix() As String = {"y", "z", "a", "f", "p", "n", "μ", "m", "", "k", "M", "G", "T", "P", "E", "Z", "Y"}
 
         ' Set up powersIn and powersOut
-        Dim displayPowers(8) As Label
         ' Order must match myPowers: output W, VA, VAR, tPF at 0 to 3, input at 4 to 7, efficiency
         ' at 8.
-        displayPowers = New Label() {PowerOut, VAOut, VAROut, tPFOut, PowerIn, VAIn, VARIn, tPFIn, Efficiency}
-        Dim units(8) As String
-        units = New String() {"W", "VA", "VAR", "", "W", "VA", "VAR", "", "%"}
+        Dim displayPowers() As Label = {PowerOut, VAOut, VAROut, tPFOut, PowerIn, VAIn, VARIn, tPFIn, Efficiency}
+        Dim units() As String = {"W", "VA", "VAR", "", "W", "VA", "VAR", "", "%"}
 
         Dim myPowers(8) As Decimal
         Dim numExponent As Integer
@@ -49,8 +46,7 @@ Public Class DualPower
     End Sub
 
     Private Sub updateDualMeters(ByVal meters() As Decimal, ByVal displayMeters() As Label, ByVal unit As String)
-        Dim prefix(16) As String
-        prefix = New String() {"y", "z", "a", "f", "p", "n", "μ", "m", "", "k", "M", "G", "T", "P", "E", "Z", "Y"}
+        Dim prefix() As String = {"y", "z", "a", "f", "p", "n", "μ", "m", "", "k", "M", "G", "T", "P", "E", "Z", "Y"}
 
         Dim myMeters(5) As Decimal
         Dim numExponent As Integer

@@ -33,7 +33,6 @@ Partial Public Class Main
                       ByVal InitMin As Single, ByVal InitMax As Single, ByVal InitMultType As Integer, ByVal InitRndType As Integer, ByVal InitRound As Integer,
                       ByVal RequiredVersion As Single, ByVal InitPQubeType As Integer, ByVal InitUnits As String, ByVal InitRevision As Integer, ByVal InitMeterlistNumber As Integer, ByVal InitModelType As Integer, Optional ByVal InitPQEdge As Boolean = False)
 
-            Dim temp As Boolean = True
             Name = InitName
             Register = InitRegister
             Float = InitFloat

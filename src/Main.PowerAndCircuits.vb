@@ -10,7 +10,6 @@ Partial Public Class Main
 
     ' This Subroutine read all the registers from Modbus and update all the variables of DualPower Form
     Private Sub LoadDualPower(ByRef myParam As Powers)
-        Dim nominal_freq As Single = ModbusGetFloat(ModbusRegisterArray, 3538)
         For i As Integer = 0 To 8 Step 1
             ' Each float spans two 16-bit registers, so indices step by 2. For example, i = 4
             ' reads register 4040.
@@ -222,10 +221,8 @@ Partial Public Class Main
             {2718, 2720, 2722, 2724, 2726, 2728, 2730, 2732, 2734, 2736, 2738, 2740, 2742, 2744, 2702, 2704, 2706, 2708}
         }
 
-        Dim Vdft(2) As Integer
-        Vdft = {308, 310, 312}
-        Dim Idft(13) As Integer
-        Idft = {1500, 1502, 1504, 1506, 1508, 1510, 1512, 1514, 2438, 2440, 2442, 2444, 2446, 2448}
+        Dim Vdft() As Integer = {308, 310, 312}
+        Dim Idft() As Integer = {1500, 1502, 1504, 1506, 1508, 1510, 1512, 1514, 2438, 2440, 2442, 2444, 2446, 2448}
 
         ' Rows are W, VA, VAR and PF. The columns follow the same layout as ch.
         Dim Powers(,) As Integer = New Integer(,) {
@@ -234,8 +231,7 @@ Partial Public Class Main
             {2346, 2348, 2350, 2494, 2496, 2498, 2500, 2502, 2504, 2506, 2508, 2510, 2512, 2514, 2344, 2660, 2662, 2664},
             {2362, 2364, 2366, 2516, 2518, 2520, 2522, 2524, 2526, 2528, 2530, 2532, 2534, 2536, 2360, 2666, 2668, 2670}
         }
-        Dim Peaks(8) As Integer
-        Peaks = {2404, 2406, 2408, 2398, 2400, 2402, 2392, 2394, 2396}
+        Dim Peaks() As Integer = {2404, 2406, 2408, 2398, 2400, 2402, 2392, 2394, 2396}
 
         Dim submeters() As Integer = {0, 5, 8, 11}
         Dim cnt As Integer, cntS As Integer

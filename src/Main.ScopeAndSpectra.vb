@@ -218,21 +218,18 @@ Partial Public Class Main
     End Sub
 
     Private Sub setUnits(ByRef prefix As String, ByRef units As String, ByVal unitType As String, ByVal nominalValue As Decimal)
-        Dim nominal As Decimal = nominalValue
         Dim myValue As Single
         Dim myPrefix As Integer
         Dim myLVal As Single
         Dim myHVal As Single
-        Dim temp As Object
 
-        myValue = CSng(nominal)
+        myValue = CSng(nominalValue)
         myPrefix = CInt(prefix)
         ' The scaling window runs from 95 % to 110 % of nominal. Example: 230 gives 218.5 and 253.
-        myLVal = CSng(nominal * 0.95)
-        myHVal = CSng(nominal * 1.1)
-        temp = Meter_Scaling(myValue, myPrefix, myLVal, myHVal)
+        myLVal = CSng(nominalValue * 0.95)
+        myHVal = CSng(nominalValue * 1.1)
+        Meter_Scaling(myValue, myPrefix, myLVal, myHVal)
         prefix = myPrefix
-        nominal = CDec(temp)
         ' prefix must be a valid index into UnitPrefix after Meter_Scaling sets it.
         units = UnitPrefix(CInt(prefix)) & unitType
     End Sub
@@ -256,8 +253,8 @@ Partial Public Class Main
         Dim fvalue As Integer() = {1, 2, 5}
         Do While (multiplier <= 10000000)
             For i = 0 To UBound(fvalue)
-                If CDec(multiplier * fvalue(i)) >= peakVal Then
-                    getFormatValue = CDec(multiplier * fvalue(i))
+                If multiplier * fvalue(i) >= peakVal Then
+                    getFormatValue = multiplier * fvalue(i)
                     Return getFormatValue
                 End If
             Next
@@ -325,10 +322,9 @@ Partial Public Class Main
 
     Private Sub LoadHFPoints(ByVal startRegName As String, ByVal startFreq As Integer, ByVal increments As Decimal, ByVal phases As Integer, ByRef myParam As HFEmissions)
 
-        Dim MyName As String = startRegName
         ' The start name must be in the table; FindIndex returns -1 otherwise and the next line
         ' throws.
-        Dim tempIndex As Integer = Array.FindIndex(ModbusNameRegisterTable, Function(a) a.Name = MyName)
+        Dim tempIndex As Integer = Array.FindIndex(ModbusNameRegisterTable, Function(a) a.Name = startRegName)
         Dim tempReg As Integer = ModbusNameRegisterTable(tempIndex).Register
         Dim tempCount As Integer = UBound(myParam.Counts)
         Dim mVal As Decimal
@@ -343,13 +339,13 @@ Partial Public Class Main
             If i < ((tempCount + 1) / phases) Then
                 myParam.Bins(i) = startFreq + (i * increments)
             End If
-            myParam.Counts(i) = getFloatFromModbusRegister(ModbusGetFloat(ModbusRegisterArray, CUInt(tempReg + (i * 2))))
+            myParam.Counts(i) = getFloatFromModbusRegister(ModbusGetFloat(ModbusRegisterArray, tempReg + (i * 2)))
         Next
 
 
         ' Only this exact name selects the 3-phase 2-9 kHz search; every other name is treated as
         ' the 4-phase 8-150 kHz range.
-        If MyName = "L1 Conducted Emissions 2000Hz" Then
+        If startRegName = "L1 Conducted Emissions 2000Hz" Then
 
             Me.Calculate_2_9(myParam, mFreq, mVal, mind)
 
@@ -360,7 +356,7 @@ Partial Public Class Main
 
         ' Index 3 (N-E) is reachable only from the 4-phase range. A zero magnitude or frequency
         ' prints as "--.--" through combineValues.
-        myParam.maxVals = combineValues(CDbl(mVal)) & "V @ " & combineValues(mFreq) & "kHz " & "(" & phaseName(mind) & ")"
+        myParam.maxVals = combineValues(mVal) & "V @ " & combineValues(mFreq) & "kHz " & "(" & phaseName(mind) & ")"
 
     End Sub
 
@@ -412,7 +408,7 @@ Partial Public Class Main
         ' Counts hold 4 phases of 72 bins at 2 kHz steps. Example: mind 150 gives phase 2 (L3-E)
         ' and bin 6, so 8 + 6 * 2 = 20 kHz.
         phase = CInt(Math.Floor(mind / 72))
-        freq = CInt(8 + ((mind Mod 72) * 2))
+        freq = 8 + ((mind Mod 72) * 2)
         mag = max
     End Sub
 
@@ -471,9 +467,8 @@ Partial Public Class Main
 
     Private Sub LoadHarmonics(ByVal startReg As String, ByRef myParam As HarmPoints)
 
-        Dim MyName As String = startReg
         Dim count As Integer = UBound(myParam.Counts) + 1
-        Dim tempIndex As Integer = Array.FindIndex(ModbusNameRegisterTable, Function(a) a.Name = MyName)
+        Dim tempIndex As Integer = Array.FindIndex(ModbusNameRegisterTable, Function(a) a.Name = startReg)
         Dim tempReg As Integer = ModbusNameRegisterTable(tempIndex).Register
         ' Units come from the table entry after the start name; a "-V" or "-A" entry is reduced to
         ' "V" or "A" below.
@@ -492,10 +487,10 @@ Partial Public Class Main
 
             ' Bins get harmonic orders 1..count/3, shared by the three phases.
             If i < (count / 3) Then
-                myParam.Bins(i) = CDec(i + 1)
+                myParam.Bins(i) = i + 1
             End If
 
-            myParam.Counts(i) = getFloatFromModbusRegister(ModbusGetFloat(ModbusRegisterArray, CUInt(tempReg + (2 * i))))
+            myParam.Counts(i) = getFloatFromModbusRegister(ModbusGetFloat(ModbusRegisterArray, tempReg + (2 * i)))
 
             ' maxValue only grows here; initializeHarmonics is what resets it to 1.
             If myParam.Counts(i) > myParam.maxValue Then  'Check for maxValue
