@@ -40,7 +40,7 @@ Partial Class Circuit14
 
     Private BetweenCallsPixels(3) As Integer
     Private UnscaledMeterValueHistory(3, 1500) As Single
-    Private init(3) As Integer
+    Private storedPoints(3) As Integer
     Private MeterMin(3) As Decimal
     Private MeterMax(3) As Decimal
     Private formLoad As Boolean = False

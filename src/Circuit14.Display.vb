@@ -103,12 +103,12 @@ Partial Public Class Circuit14
 
     ''' <summary>Adds a value to graph i and redraws it between MeterMin and MeterMax.</summary>
     Private Sub AddToGraph(i As Integer, value As Decimal)
-        Dim count As Integer = Math.Min(init(i) + 1, powerGraphs(i).Width \ BetweenCallsPixels(i))
+        Dim count As Integer = Math.Min(storedPoints(i) + 1, powerGraphs(i).Width \ BetweenCallsPixels(i))
         For k As Integer = count - 1 To 1 Step -1
             UnscaledMeterValueHistory(i, k) = UnscaledMeterValueHistory(i, k - 1)
         Next
         UnscaledMeterValueHistory(i, 0) = CSng(value)
-        init(i) = count
+        storedPoints(i) = count
         Dim bmp As New Bitmap(powerGraphs(i).Width, powerGraphs(i).Height)
         Using g As Graphics = Graphics.FromImage(bmp)
             g.Clear(Color.White)

@@ -3,7 +3,6 @@ Imports System.IO
 Partial Public Class Main
     Inherits System.Windows.Forms.Form
 
-    'Required by the Windows Form Designer
     Public Shared ModbusRegisterArray As Byte()
 
 #Region "Dual Power 2.0"
@@ -100,13 +99,13 @@ Partial Public Class Main
         End Try
     End Sub
 
-    Private Sub CheckUpdateToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAbout.Click
+    Private Sub btnAbout_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAbout.Click
         Me.CheckUpdate()
     End Sub
 #End Region
 
-#Region "PQube menu"
-    Private Sub CustomRegisterToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles btnCustomReg.Click
+#Region "Custom register"
+    Private Sub btnCustomReg_Click(sender As Object, e As EventArgs) Handles btnCustomReg.Click
         CustomReg.Show()
     End Sub
 #End Region
@@ -301,7 +300,7 @@ Partial Public Class Main
 
     End Sub
 
-    Private Sub btnMains_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnC1.Click, btnC2.Click, btnC3.Click, btnC5.Click, btnC4.Click, btnC9.Click, btnC8.Click, btnC7.Click, btnC6.Click, btnC14.Click, btnC13.Click, btnC12.Click, btnC11.Click, btnC10.Click
+    Private Sub btnCircuit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnC1.Click, btnC2.Click, btnC3.Click, btnC5.Click, btnC4.Click, btnC9.Click, btnC8.Click, btnC7.Click, btnC6.Click, btnC14.Click, btnC13.Click, btnC12.Click, btnC11.Click, btnC10.Click
         ' The index comes from the position in circuitsButtons, not from the Handles list. That
         ' array must be in the same order as circuitForms, Circuit1 to Circuit14.
         Dim index As Integer = Array.IndexOf(circuitsButtons, sender)

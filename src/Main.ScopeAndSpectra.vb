@@ -26,7 +26,7 @@ Partial Public Class Main
 #End Region
 
     Private Sub StartCommandsWindow()
-        Dim PassVar(3) As Byte
+        Dim probeBytes(3) As Byte
 
         ReqHarmonic = True
 
@@ -59,16 +59,16 @@ Partial Public Class Main
                 'Check for 3P2W or 3P3W ENV2-THP
 
                 If (iPQubeModel <> PQubeModels.PQube3_3P2W_M) Then
-                    Dim fFirmwVersA As Decimal
+                    Dim probeBFirmware As Decimal
                     .gbProbeB.Visible = True
-                    ' PassVar is reused for every read; a failed request leaves the label text
+                    ' probeBytes is reused for every read; a failed request leaves the label text
                     ' unchanged.
-                    If ModbusRequest(READ_HOLDING_REGISTER, 910, 2, PassVar, True, False, ModbusTransactionIdentifier, 0, 4) Then
-                        fFirmwVersA = Me.getFloatFromModbusRegister(ModbusGetFloat(PassVar, 0))
-                        PQubeCommands.lbFirmwB.Text = "Firmware Version: " & fFirmwVersA
+                    If ModbusRequest(READ_HOLDING_REGISTER, 910, 2, probeBytes, True, False, ModbusTransactionIdentifier, 0, 4) Then
+                        probeBFirmware = Me.getFloatFromModbusRegister(ModbusGetFloat(probeBytes, 0))
+                        PQubeCommands.lbFirmwB.Text = "Firmware Version: " & probeBFirmware
                     End If
-                    If ModbusRequest(READ_HOLDING_REGISTER, 914, 2, PassVar, True, False, ModbusTransactionIdentifier, 0, 4) Then
-                        PQubeCommands.lbModelB.Text = "Model: ENV2-THP" & ModbusGetString(PassVar, 0)
+                    If ModbusRequest(READ_HOLDING_REGISTER, 914, 2, probeBytes, True, False, ModbusTransactionIdentifier, 0, 4) Then
+                        PQubeCommands.lbModelB.Text = "Model: ENV2-THP" & ModbusGetString(probeBytes, 0)
                     End If
                     .gbSendEmail.Location = New Point(.gbProbeB.Location.X, .gbProbeB.Location.Y + .gbProbeB.Height + FIVE_PIXELS)
                     .ResetPeakGroup.Location = New Point(.gbSendEmail.Location.X, .gbSendEmail.Location.Y + .gbSendEmail.Height + FIVE_PIXELS)
@@ -87,13 +87,13 @@ Partial Public Class Main
                     .btnClose.Location = New Point(110, .ResetEnergyGroup.Location.Y + .ResetEnergyGroup.Height + 6)
                 End If
 
-                Dim fFirmwVersA1 As Decimal
-                If ModbusRequest(READ_HOLDING_REGISTER, 908, 2, PassVar, True, False, ModbusTransactionIdentifier, 0, 4) Then
-                    fFirmwVersA1 = Me.getFloatFromModbusRegister(ModbusGetFloat(PassVar, 0))
-                    PQubeCommands.lbFirmwA.Text = "Firmware Version: " & fFirmwVersA1
+                Dim probeAFirmware As Decimal
+                If ModbusRequest(READ_HOLDING_REGISTER, 908, 2, probeBytes, True, False, ModbusTransactionIdentifier, 0, 4) Then
+                    probeAFirmware = Me.getFloatFromModbusRegister(ModbusGetFloat(probeBytes, 0))
+                    PQubeCommands.lbFirmwA.Text = "Firmware Version: " & probeAFirmware
                 End If
-                If ModbusRequest(READ_HOLDING_REGISTER, 912, 2, PassVar, True, False, ModbusTransactionIdentifier, 0, 4) Then
-                    PQubeCommands.lbModelA.Text = "Model: ENV2-THP" & ModbusGetString(PassVar, 0)
+                If ModbusRequest(READ_HOLDING_REGISTER, 912, 2, probeBytes, True, False, ModbusTransactionIdentifier, 0, 4) Then
+                    PQubeCommands.lbModelA.Text = "Model: ENV2-THP" & ModbusGetString(probeBytes, 0)
                 End If
             End If
             .Height = .btnClose.Location.Y + .btnClose.Height + 50
@@ -330,7 +330,7 @@ Partial Public Class Main
         Dim mVal As Decimal
         Dim mFreq As Decimal
         Dim phaseName As String() = {"L1-E", "L2-E", "L3-E", "N-E"}
-        Dim mind As Integer
+        Dim maxIndex As Integer
 
         For i = 0 To tempCount
 
@@ -347,20 +347,20 @@ Partial Public Class Main
         ' the 4-phase 8-150 kHz range.
         If startRegName = "L1 Conducted Emissions 2000Hz" Then
 
-            Me.Calculate_2_9(myParam, mFreq, mVal, mind)
+            Me.Calculate_2_9(myParam, mFreq, mVal, maxIndex)
 
         Else
-            Me.Calculate_8_150(myParam, mFreq, mVal, mind)
+            Me.Calculate_8_150(myParam, mFreq, mVal, maxIndex)
         End If
 
 
         ' Index 3 (N-E) is reachable only from the 4-phase range. A zero magnitude or frequency
-        ' prints as "--.--" through combineValues.
-        myParam.maxVals = combineValues(mVal) & "V @ " & combineValues(mFreq) & "kHz " & "(" & phaseName(mind) & ")"
+        ' prints as "--.--" through formatTwoDecimals.
+        myParam.maxVals = formatTwoDecimals(mVal) & "V @ " & formatTwoDecimals(mFreq) & "kHz " & "(" & phaseName(maxIndex) & ")"
 
     End Sub
 
-    Private Function combineValues(ByVal value As Double)
+    Private Function formatTwoDecimals(ByVal value As Double)
 
         Dim str As String = "--.--"
 
@@ -372,21 +372,21 @@ Partial Public Class Main
     Private Sub Calculate_2_9(ByVal myParam As HFEmissions, ByRef freq As Decimal, ByRef mag As Decimal, ByRef phase As Integer)
 
         Dim max As Decimal = 0
-        Dim mind As Integer
+        Dim maxIndex As Integer
 
         ' The bound 107 must equal the count given to initializeHF minus one. If no count is above
-        ' 0, mind stays 0 and the result reads L1-E at 2 kHz with magnitude 0.
+        ' 0, maxIndex stays 0 and the result reads L1-E at 2 kHz with magnitude 0.
         For i = 0 To 107
             If myParam.Counts(i) > max Then
                 max = myParam.Counts(i)
-                mind = i
+                maxIndex = i
             End If
         Next
 
-        ' Counts hold 3 phases of 36 bins each. Example: mind 40 gives phase 1 (L2-E) and bin 4,
+        ' Counts hold 3 phases of 36 bins each. Example: maxIndex 40 gives phase 1 (L2-E) and bin 4,
         ' so 2 + 4 * 0.2 = 2.8 kHz.
-        phase = CInt(Math.Floor(mind / 36))
-        freq = 2 + ((mind Mod 36) * CDec(0.2))
+        phase = CInt(Math.Floor(maxIndex / 36))
+        freq = 2 + ((maxIndex Mod 36) * CDec(0.2))
         mag = max
 
     End Sub
@@ -394,25 +394,25 @@ Partial Public Class Main
     Private Sub Calculate_8_150(ByVal myParam As HFEmissions, ByRef freq As Integer, ByRef mag As Decimal, ByRef phase As Integer)
 
         Dim max As Decimal = 0
-        Dim mind As Integer
+        Dim maxIndex As Integer
 
         ' The bound 287 must match the 288 counts set up in btnHF8_150k_Click.
         For i = 0 To 287
             If myParam.Counts(i) > max Then
                 max = myParam.Counts(i)
-                mind = i
+                maxIndex = i
             End If
         Next
 
 
-        ' Counts hold 4 phases of 72 bins at 2 kHz steps. Example: mind 150 gives phase 2 (L3-E)
+        ' Counts hold 4 phases of 72 bins at 2 kHz steps. Example: maxIndex 150 gives phase 2 (L3-E)
         ' and bin 6, so 8 + 6 * 2 = 20 kHz.
-        phase = CInt(Math.Floor(mind / 72))
-        freq = 8 + ((mind Mod 72) * 2)
+        phase = CInt(Math.Floor(maxIndex / 72))
+        freq = 8 + ((maxIndex Mod 72) * 2)
         mag = max
     End Sub
 
-    Private Sub HFMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHF2_9k.Click
+    Private Sub btnHF2_9k_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHF2_9k.Click
         btnHF2_9k.Enabled = False
 
         With HF_2_9kHz
@@ -504,7 +504,7 @@ Partial Public Class Main
         End If
     End Sub
 
-    Private Sub VHarmonicsMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVHarm.Click
+    Private Sub btnVHarm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnVHarm.Click
 
         btnVHarm.Enabled = False
         With Voltage_Harmonics
@@ -515,7 +515,7 @@ Partial Public Class Main
 
     End Sub
 
-    Private Sub CHarmonicsMenu_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIHarm.Click
+    Private Sub btnIHarm_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnIHarm.Click
 
         btnIHarm.Enabled = False
         With Current_Harmonics

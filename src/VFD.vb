@@ -21,7 +21,7 @@ Public Class VFD
     Private Sub updateVFDMeters(meters As Decimal(), displayMeters As Label(), unit As String, decimalPlaces As Integer)
         ' Prefixes step by powers of 1000, and index 8 is the unprefixed slot, so exponent 9 gives
         ' k and 7 gives m. The exponent must stay within 0 to 16.
-        Dim multiplier() As String = {"y", "z", "a", "f", "p", "n", "μ", "m", "", "k", "M", "G", "T", "P", "E", "Z", "Y"}
+        Dim prefixes() As String = {"y", "z", "a", "f", "p", "n", "μ", "m", "", "k", "M", "G", "T", "P", "E", "Z", "Y"}
         Dim meter(17) As Decimal
         Dim exponent As Integer
         Dim temp As Decimal
@@ -33,7 +33,7 @@ Public Class VFD
             meter(i) = Main.Meter_Scaling(meters(i), exponent, temp, temp)
             ' A percentage keeps its value and takes no prefix.
             If unit = "%" AndAlso exponent <> PowerPrefix.PREFIX_NONE Then meter(i) = meters(i) : exponent = PowerPrefix.PREFIX_NONE
-            displayMeters(i).Text = Format(meter(i), formatString) & multiplier(exponent) & unit
+            displayMeters(i).Text = Format(meter(i), formatString) & prefixes(exponent) & unit
         Next
     End Sub
 
