@@ -212,7 +212,7 @@ Partial Public Class Main
             myParam.VectorAng(i) = Me.getFloatFromModbusRegister(ModbusGetFloat(ModbusRegisterArray, VectorRegister + i * 2 + 6))
         Next
 
-        myParam.PeakValue = getFormatValue(myParam.PeakValue)
+        myParam.PeakValue = roundUpToScaleStep(myParam.PeakValue)
         Call setUnits(myParam.Prefix, myParam.Units, unitType, myParam.Nominal)
 
     End Sub
@@ -245,7 +245,7 @@ Partial Public Class Main
 
     End Function
 
-    Private Function getFormatValue(ByVal peakVal As Decimal) As Decimal
+    Private Function roundUpToScaleStep(ByVal peakVal As Decimal) As Decimal
 
         ' Rounds the peak up to the next 1-2-5 step. Example: 327 gives 500 and 0.4 gives 1;
         ' anything above 50,000,000 falls through to 1.
@@ -254,14 +254,14 @@ Partial Public Class Main
         Do While (multiplier <= 10000000)
             For i = 0 To UBound(fvalue)
                 If multiplier * fvalue(i) >= peakVal Then
-                    getFormatValue = multiplier * fvalue(i)
-                    Return getFormatValue
+                    roundUpToScaleStep = multiplier * fvalue(i)
+                    Return roundUpToScaleStep
                 End If
             Next
             multiplier *= 10
         Loop
-        getFormatValue = 1
-        Return getFormatValue
+        roundUpToScaleStep = 1
+        Return roundUpToScaleStep
 
     End Function
 
