@@ -89,7 +89,7 @@ Public Class PQubeCommands
         Main.ReqHarmonic = True
     End Sub
 
-    Private Sub Harmonic_GotFocus()
+    Private Sub Harmonic_GotFocus(sender As Object, e As EventArgs)
         Me.AcceptButton = SetHarmButton
     End Sub
 
